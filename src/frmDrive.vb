@@ -56,13 +56,18 @@ Public Class frmDrive
     Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
         Dim newrow As DataRow
         newrow = driveDT.NewRow
-        newrow("DDriveNo") = InputBox("Enter drive number", "New Record")
-        newrow("DDriveName") = InputBox("Enter drive name", "New Record")
-        newrow("DDriveChair") = InputBox("Enter drive chair", "New Record")
-        newrow("DGoal") = InputBox("Enter drive goal", "New Record")
-        newrow("DYTDTotal") = InputBox("Enter drive YTD total", "New Record")
-        newrow("DLastYrTotal") = InputBox("Enter drive last year total", "New Record")
-        driveDT.Rows.Add(newrow)
+        Try
+            newrow("DDriveNo") = InputBox("Enter drive number", "New Record")
+            newrow("DDriveName") = InputBox("Enter drive name", "New Record")
+            newrow("DDriveChair") = InputBox("Enter drive chair", "New Record")
+            newrow("DGoal") = InputBox("Enter drive goal", "New Record")
+            newrow("DYTDTotal") = InputBox("Enter drive YTD total", "New Record")
+            newrow("DLastYrTotal") = InputBox("Enter drive last year total", "New Record")
+            driveDT.Rows.Add(newrow)
+        Catch ex As ArgumentException
+            ' A cancelled or non-numeric answer can't be stored in a number column; no record is added.
+            MsgBox(ex.Message, , "New Record")
+        End Try
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click

@@ -73,22 +73,36 @@ Public Class frmDriveTests
         Assert.Equal({"2", "4", "4", "3", "1", "1"}, seen)
     End Sub
 
-    <Fact>
-    Public Sub AddThenUpdateWritesTheNewRecord()
-        Dim answers As New Queue(Of String)({"5", "Gala Night", "Sue Fox", "7000", "100", "0"})
+    ' Presses Add To Dataset and answers each input box with the next answer, and a message box with OK.
+    Private Sub AddAnswering(ParamArray answers As String())
+        Dim queue As New Queue(Of String)(answers)
         Using answerer As New Timer With {.Interval = 100}
             AddHandler answerer.Tick,
                 Sub()
                     Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault()
-                    If dialog Is Nothing OrElse dialog Is form OrElse answers.Count = 0 Then Return
-                    dialog.Controls.OfType(Of TextBox)().Single().Text = answers.Dequeue()
+                    If dialog Is Nothing OrElse dialog Is form Then Return
+                    For Each answerBox In dialog.Controls.OfType(Of TextBox)()
+                        answerBox.Text = queue.Dequeue()
+                    Next
                     DirectCast(dialog.AcceptButton, Button).PerformClick()
                 End Sub
             answerer.Start()
             Press("btnAdd")
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddThenUpdateWritesTheNewRecord()
+        AddAnswering("5", "Gala Night", "Sue Fox", "7000", "100", "0")
         Press("btnUpdateDatabase")
         Assert.Equal("5|Gala Night|Sue Fox", RowsInFile().Last())
+    End Sub
+
+    <Fact>
+    Public Sub AddWithANonNumericGoalAddsNoRecord()
+        AddAnswering("5", "Gala Night", "Sue Fox", "abc")
+        Press("btnLast")
+        Assert.Equal("4", Box("txtDDriveNo").Text)
     End Sub
 
     <Fact>
