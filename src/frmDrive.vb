@@ -72,7 +72,7 @@ Public Class frmDrive
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
 
-        currMang.RemoveAt(currMang.Position)
+        If currMang.Count > 0 Then currMang.RemoveAt(currMang.Position)
 
     End Sub
 
@@ -89,6 +89,11 @@ Public Class frmDrive
             currMang.Position -= 1
         End If
         ' Only rows added, changed or deleted since Fill are written back.
-        daDrive.Update(driveDT)
+        Try
+            daDrive.Update(driveDT)
+        Catch ex As Common.DbException
+            ' A row the file refuses, such as a drive number it already holds, stays in the dataset to be mended.
+            MsgBox(ex.Message, , "Update Database")
+        End Try
     End Sub
 End Class

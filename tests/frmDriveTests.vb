@@ -73,8 +73,8 @@ Public Class frmDriveTests
         Assert.Equal({"2", "4", "4", "3", "1", "1"}, seen)
     End Sub
 
-    ' Presses Add To Dataset and answers each input box with the next answer, and a message box with OK.
-    Private Sub AddAnswering(ParamArray answers As String())
+    ' Presses the button and answers each input box that it opens with the next answer, and a message box with OK.
+    Private Sub PressAnswering(name As String, ParamArray answers As String())
         Dim queue As New Queue(Of String)(answers)
         Using answerer As New Timer With {.Interval = 100}
             AddHandler answerer.Tick,
@@ -87,22 +87,33 @@ Public Class frmDriveTests
                     DirectCast(dialog.AcceptButton, Button).PerformClick()
                 End Sub
             answerer.Start()
-            Press("btnAdd")
+            Press(name)
         End Using
     End Sub
 
     <Fact>
     Public Sub AddThenUpdateWritesTheNewRecord()
-        AddAnswering("5", "Gala Night", "Sue Fox", "7000", "100", "0")
+        PressAnswering("btnAdd", "5", "Gala Night", "Sue Fox", "7000", "100", "0")
         Press("btnUpdateDatabase")
         Assert.Equal("5|Gala Night|Sue Fox", RowsInFile().Last())
     End Sub
 
     <Fact>
     Public Sub AddWithANonNumericGoalAddsNoRecord()
-        AddAnswering("5", "Gala Night", "Sue Fox", "abc")
+        PressAnswering("btnAdd", "5", "Gala Night", "Sue Fox", "abc")
         Press("btnLast")
         Assert.Equal("4", Box("txtDDriveNo").Text)
+    End Sub
+
+    <Fact>
+    Public Sub AddOfADriveNumberTheFileHoldsIsNotWrittenAndStaysToBeMended()
+        PressAnswering("btnAdd", "2", "Gala Night", "Sue Fox", "7000", "100", "0")
+        PressAnswering("btnUpdateDatabase")
+        Assert.Equal(4, RowsInFile().Count)
+        Press("btnLast")
+        TypeInto("txtDDriveNo", "5")
+        Press("btnUpdateDatabase")
+        Assert.Equal("5|Gala Night|Sue Fox", RowsInFile().Last())
     End Sub
 
     <Fact>
@@ -121,6 +132,15 @@ Public Class frmDriveTests
         Assert.Equal("3", Box("txtDDriveNo").Text)
         Press("btnUpdateDatabase")
         Assert.Equal({"1|Spring Appeal|Ann Baker", "3|Autumn Dinner|Mary Davis", "4|Winter Walk|Joe Evans"}, RowsInFile())
+    End Sub
+
+    <Fact>
+    Public Sub DeleteWithNoRecordLeftDoesNothing()
+        For i = 1 To 5
+            Press("btnDelete")
+        Next
+        Press("btnUpdateDatabase")
+        Assert.Empty(RowsInFile())
     End Sub
 
     <Fact>
