@@ -20,7 +20,7 @@ Public Class frmDrive
         cbDrive = New OleDbCommandBuilder(daDrive)
         daDrive.Fill(driveDT)
 
-        txtDDriveNo.DataBindings.Add(New Binding("Text", driveDT, "DDriveNO"))
+        txtDDriveNo.DataBindings.Add(New Binding("Text", driveDT, "DDriveNo"))
         txtDDriveName.DataBindings.Add(New Binding("Text", driveDT, "DDriveName"))
         txtDDriveChair.DataBindings.Add(New Binding("Text", driveDT, "DDriveChair"))
         txtDGoal.DataBindings.Add(New Binding("Text", driveDT, "DGoal"))
